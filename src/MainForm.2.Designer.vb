@@ -1,0 +1,56 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents adjLevel2 As System.Windows.Forms.TextBox
+    Friend WithEvents adjLevel3 As System.Windows.Forms.TextBox
+    Friend WithEvents adjLevel4 As System.Windows.Forms.TextBox
+    Friend WithEvents adjLevel5 As System.Windows.Forms.TextBox
+    Friend WithEvents adjLevel6 As System.Windows.Forms.TextBox
+    Friend WithEvents adjLevel7 As System.Windows.Forms.TextBox
+    Friend WithEvents adjLevel8 As System.Windows.Forms.TextBox
+    Friend WithEvents adjLevel1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents delaySet8 As System.Windows.Forms.TextBox
+    Friend WithEvents widthSet8 As System.Windows.Forms.TextBox
+    Friend WithEvents dcOFF8 As System.Windows.Forms.TextBox
+    Friend WithEvents dcON8 As System.Windows.Forms.TextBox
+    Friend WithEvents burstCount8 As System.Windows.Forms.TextBox
+    Friend WithEvents syncTo8 As System.Windows.Forms.ComboBox
+    Friend WithEvents outputMode8 As System.Windows.Forms.ComboBox
+    Friend WithEvents channelMode8 As System.Windows.Forms.ComboBox
+    Friend WithEvents waitCount8 As System.Windows.Forms.TextBox
+    Friend WithEvents delaySet7 As System.Windows.Forms.TextBox
+    Friend WithEvents widthSet7 As System.Windows.Forms.TextBox
+    Friend WithEvents dcOFF7 As System.Windows.Forms.TextBox
+    Friend WithEvents dcON7 As System.Windows.Forms.TextBox
+    Friend WithEvents burstCount7 As System.Windows.Forms.TextBox
+    Friend WithEvents syncTo7 As System.Windows.Forms.ComboBox
+    Friend WithEvents outputMode7 As System.Windows.Forms.ComboBox
+    Friend WithEvents channelMode7 As System.Windows.Forms.ComboBox
+    Friend WithEvents waitCount7 As System.Windows.Forms.TextBox
+    Friend WithEvents delaySet6 As System.Windows.Forms.TextBox
+    Friend WithEvents widthSet6 As System.Windows.Forms.TextBox
+    Friend WithEvents dcOFF6 As System.Windows.Forms.TextBox
+    Friend WithEvents dcON6 As System.Windows.Forms.TextBox
+    Friend WithEvents burstCount6 As System.Windows.Forms.TextBox
+    Friend WithEvents syncTo6 As System.Windows.Forms.ComboBox
+    Friend WithEvents outputMode6 As System.Windows.Forms.ComboBox
+    Friend WithEvents channelMode6 As System.Windows.Forms.ComboBox
+    Friend WithEvents waitCount6 As System.Windows.Forms.TextBox
+    Friend WithEvents delaySet5 As System.Windows.Forms.TextBox
+    Friend WithEvents widthSet5 As System.Windows.Forms.TextBox
+    Friend WithEvents instList As System.Windows.Forms.ComboBox
+    Friend WithEvents RatenClock As System.Windows.Forms.GroupBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents SystClockOutSet As System.Windows.Forms.ComboBox
+    Friend WithEvents SystRateSet As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents SystRefClockSet As System.Windows.Forms.ComboBox
+    Friend WithEvents SystemGoup As System.Windows.Forms.GroupBox
+    Friend WithEvents SystModeset As System.Windows.Forms.GroupBox
+    Friend WithEvents radioDC As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioBURST As System.Windows.Forms.RadioButton
+    Friend WithEvents systBurstSet As System.Windows.Forms.TextBox
+End Class

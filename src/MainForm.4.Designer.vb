@@ -1,0 +1,56 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents waitCount3 As TextBox
+    Friend WithEvents delaySet2 As TextBox
+    Friend WithEvents widthSet2 As TextBox
+    Friend WithEvents dcOFF2 As TextBox
+    Friend WithEvents dcON2 As TextBox
+    Friend WithEvents burstCount2 As TextBox
+    Friend WithEvents syncTo2 As ComboBox
+    Friend WithEvents outputMode2 As ComboBox
+    Friend WithEvents channelMode2 As ComboBox
+    Friend WithEvents waitCount2 As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents CH1 As CheckBox
+    Friend WithEvents CH2 As CheckBox
+    Friend WithEvents delaySet1 As TextBox
+    Friend WithEvents CH3 As CheckBox
+    Friend WithEvents widthSet1 As TextBox
+    Friend WithEvents CH4 As CheckBox
+    Friend WithEvents dcOFF1 As TextBox
+    Friend WithEvents RunStopBttn As Button
+    Friend WithEvents RefreshList As Button
+    Friend WithEvents SerialPort As System.IO.Ports.SerialPort
+    Friend WithEvents KeyLockBttn As Button
+    Friend WithEvents Timer As System.Windows.Forms.Timer
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents CH5 As CheckBox
+    Friend WithEvents dcON1 As TextBox
+    Friend WithEvents CH6 As CheckBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents CH7 As CheckBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents CH8 As CheckBox
+    Friend WithEvents burstCount1 As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents syncTo1 As ComboBox
+    Friend WithEvents outputMode1 As ComboBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents channelMode1 As ComboBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents waitCount1 As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents MenuStrip2 As MenuStrip
+    Friend WithEvents FileToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PortSettingsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents GARNOTIXToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DeviceToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents GUIToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UploadSettingsToolStripMenuItem As ToolStripMenuItem
+End Class

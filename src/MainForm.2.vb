@@ -73,6 +73,10 @@ Partial Public Class MainForm
         PortSetting.ShowDialog()
     End Sub
 
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
     Private Sub Label25_Click(sender As Object, e As EventArgs) Handles Label25.Click
         PortSetting.ShowDialog()
 

@@ -155,9 +155,9 @@ Partial Public Class MainForm
             ' convert, keyLockStat and the image keep their previous values.
             keyLockStat = GetSetting(":SYST:KLOC?")
             If keyLockStat Then
-                KeyLockBttn.BackgroundImage = System.Drawing.Image.FromFile("E:\Codes\500 Series GUI\500 Series GUI\keypadOFF.png")
+                KeyLockBttn.BackgroundImage = My.Resources.keypadOFF
             Else
-                KeyLockBttn.BackgroundImage = System.Drawing.Image.FromFile("E:\Codes\500 Series GUI\500 Series GUI\keypadON.png")
+                KeyLockBttn.BackgroundImage = My.Resources.keypadON
             End If
         Catch
         End Try

@@ -19,5 +19,10 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global._500_Series_GUI.My.Forms.MainForm
         End Sub
+
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
+        Protected Overrides Sub OnCreateSplashScreen()
+            Me.SplashScreen = Global._500_Series_GUI.My.Forms.Splash
+        End Sub
     End Class
 End Namespace

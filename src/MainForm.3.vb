@@ -348,7 +348,6 @@ Partial Public Class MainForm
             SendData(":SYST:KLOC 0")
             SendData(":DISP:MODE OFF")
             SerialPort.DiscardInBuffer()
-            SerialPort.DiscardOutBuffer()
             SerialPort.Dispose()
             SerialPort.Close()
 

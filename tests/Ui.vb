@@ -40,26 +40,27 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Queues answer for the next open modal form whose title is caption; it runs inside that
-    ''' form's loop once the form is shown, and is given the form. It is dropped once owner, the
-    ''' dialog it was queued from, has closed, or after ten seconds.
+    ''' Sets answer to run for the next modal form whose title is caption (any modal form for "");
+    ''' it runs inside that form's loop once the form is shown, and is given the form. It is
+    ''' dropped once owner, the dialog it was set from, has closed, or after 30 seconds.
     ''' </summary>
     Public Sub Answer(caption As String, answer As Action(Of Form), Optional owner As Form = Nothing)
-        Dim tries As Integer = 0
-        Dim attempt As Action = Nothing
-        attempt = Sub()
-                      For Each f As Form In Application.OpenForms
-                          If f.Visible AndAlso f.Modal AndAlso f.Text = caption Then
-                              answer(f)
-                              Exit Sub
-                          End If
-                      Next
-                      tries += 1
-                      If tries > 2000 OrElse (owner IsNot Nothing AndAlso Not owner.Visible) Then Exit Sub
-                      Thread.Sleep(5)
-                      marshal.BeginInvoke(attempt)
-                  End Sub
-        marshal.BeginInvoke(attempt)
+        ' A timer, not a queued call: DoEvents under Mono runs queued calls until none is left, so
+        ' one that queues itself again would never let the program's own waiting loops go on.
+        Dim waited As Stopwatch = Stopwatch.StartNew()
+        Dim poll As New System.Windows.Forms.Timer() With {.Interval = 20}
+        AddHandler poll.Tick, Sub()
+                                  For Each f As Form In Application.OpenForms
+                                      If f.Visible AndAlso f.Modal AndAlso (caption = "" OrElse f.Text = caption) Then
+                                          poll.Dispose()
+                                          answer(f)
+                                          Exit Sub
+                                      End If
+                                  Next
+                                  If waited.Elapsed.TotalSeconds > 30 Then poll.Dispose()
+                              End Sub
+        If owner IsNot Nothing Then AddHandler owner.FormClosed, Sub() poll.Dispose()
+        poll.Start()
     End Sub
 
     ''' <summary>Clicks the button of form f whose text, without its access key, is text.</summary>

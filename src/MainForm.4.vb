@@ -238,6 +238,14 @@ Partial Public Class MainForm
 
     End Sub
 
+    Private Sub PulseCountSrc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles PulseCountSrc.SelectedIndexChanged
+
+        If InitLoad Then Exit Sub
+
+        SendData(":PULSE0:COUNTER:COUNT " & PulseCountSrc.Text)
+
+    End Sub
+
     Private Sub trigMode_SelectedIndexChanged(sender As Object, e As EventArgs) Handles trigMode.SelectedIndexChanged
 
         If InitLoad Then Exit Sub

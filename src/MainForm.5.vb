@@ -302,11 +302,46 @@ Partial Public Class MainForm
 
 
     Private Sub UploadSettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UploadSettingsToolStripMenuItem.Click
-
+        Using dialog As New OpenFileDialog With {.Filter = "Settings (*.txt)|*.txt|All files (*.*)|*.*"}
+            If dialog.ShowDialog() = DialogResult.OK Then UploadSettings(dialog.FileName)
+        End Using
     End Sub
 
     Private Sub DownloadSettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DownloadSettingToolStripMenuItem.Click
+        Using dialog As New SaveFileDialog With {.Filter = "Settings (*.txt)|*.txt|All files (*.*)|*.*"}
+            If dialog.ShowDialog() = DialogResult.OK Then DownloadSetting(dialog.FileName)
+        End Using
+    End Sub
 
+    ''' <summary>
+    ''' Reads the system and channel settings that ReadDevSetting reads (run state and keypad lock
+    ''' aside) and writes them to fileName, one set command a line, such as ":PULSE1:DEL 0.000001".
+    ''' </summary>
+    Public Sub DownloadSetting(fileName As String)
+        Dim queries As New List(Of String)
+        For Each key As String In {"PER", "BCO", "PCO", "OCO", "ICL", "OCL", "MODE", "TRIG:MODE", "TRIG:EDGE", "TRIG:LEV", "GATE:MOD", "GATE:LOGIC", "GATE:LEV"}
+            queries.Add(":PULSE0:" & key)
+        Next
+        For ch As Integer = 1 To ChCount
+            For Each key As String In {"STAT", "SYNC", "OUTP:MODE", "OUTP:AMPL", "CMODE", "DEL", "WIDTH", "BCO", "WCO", "PCO", "OCO", "CGAT", "MUX"}
+                queries.Add(":PULSE" & ch & ":" & key)
+            Next
+        Next
+        Dim lines As New List(Of String)
+        For Each query As String In queries
+            lines.Add(query & " " & GetSetting(query & "?"))
+        Next
+        System.IO.File.WriteAllLines(fileName, lines)
+    End Sub
+
+    ''' <summary>
+    ''' Sends each line of fileName to the unit, waiting for its reply, then rereads the window.
+    ''' </summary>
+    Public Sub UploadSettings(fileName As String)
+        For Each line As String In System.IO.File.ReadAllLines(fileName)
+            If Trim(line) <> "" Then GetSetting(Trim(line))
+        Next
+        ReadDevSetting()
     End Sub
 #End Region
 

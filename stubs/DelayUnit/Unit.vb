@@ -1,3 +1,4 @@
+' Stand-in for the delay generator unit, for running the program where no unit is attached.
 Imports System.Globalization
 
 ''' <summary>

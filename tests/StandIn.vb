@@ -15,7 +15,7 @@ Public Class StandIn
         Port = "/tmp/delayunit-test-" & Process.GetCurrentProcess().Id & "-" & started
         Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DelayUnit.exe")
         Dim start As New ProcessStartInfo("mono", """" & exe & """ --link " & Port & " " & String.Join(" ", args.Select(Function(a) """" & a & """"))) With {
-            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = False}
+            .UseShellExecute = False, .RedirectStandardOutput = True}
         unit = Process.Start(start)
         unit.StandardOutput.ReadLine()
     End Sub

@@ -14,8 +14,8 @@ Public Module Ui
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
                                 marshal = New Control()
-                                marshal.CreateControl()
-                                Dim h = marshal.Handle
+                                ' Reading Handle makes the window that Invoke needs.
+                                Dim handle As IntPtr = marshal.Handle
                                 ready.Set()
                                 Application.Run()
                             End Sub)

@@ -35,13 +35,13 @@ Partial Public Class MainForm
 
         ' The rate shown here comes from the period in SystRateSet, so it follows that box and not
         ' a separate rate value.
-        ToolTip1.Show("Approx. " & evaluateThisNumber(SystRateSet.Text) & "Hz", Label11)
+        ToolTip1.SetToolTip(Label11, "Approx. " & evaluateThisNumber(SystRateSet.Text) & "Hz")
 
     End Sub
 
     Private Sub SanitzedBttn_MouseEnter(sender As Object, e As EventArgs) Handles SanitzedBttn.MouseEnter
 
-        ToolTip1.Show("Erases ALL User Settings Save into the Memory Bins", SanitzedBttn)
+        ToolTip1.SetToolTip(SanitzedBttn, "Erases ALL User Settings Save into the Memory Bins")
 
     End Sub
 
@@ -49,7 +49,7 @@ Partial Public Class MainForm
 
         ' The tooltip reads the cached runStat, so it is only as current as the last GetRunStat
         ' call.
-        If runStat Then ToolTip1.Show("OUTPUTS are Active!... Click to STOP", RunStopBttn) Else ToolTip1.Show("RUN", RunStopBttn)
+        If runStat Then ToolTip1.SetToolTip(RunStopBttn, "OUTPUTS are Active!... Click to STOP") Else ToolTip1.SetToolTip(RunStopBttn, "RUN")
 
         ' Label31 stays visible only while the pointer is over the run button, and MouseLeave
         ' hides it again.
@@ -66,9 +66,9 @@ Partial Public Class MainForm
     Private Sub KeyLockBttn_MouseEnter(sender As Object, e As EventArgs) Handles KeyLockBttn.MouseEnter
 
         If keyLockStat Then
-            ToolTip1.Show("KEYPAD currently is LOCKED!... Click to UNLOCK", KeyLockBttn)
+            ToolTip1.SetToolTip(KeyLockBttn, "KEYPAD currently is LOCKED!... Click to UNLOCK")
         Else
-            ToolTip1.Show("Click to LOCK KEYPAD", KeyLockBttn)
+            ToolTip1.SetToolTip(KeyLockBttn, "Click to LOCK KEYPAD")
         End If
 
     End Sub

@@ -86,9 +86,10 @@ Partial Public Class MainForm
 #Region "GUI"
     Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
         ' Counts ticks; how much time one tick stands for depends on the Timer interval. Mono's
-        ' SerialPort never raises DataReceived, so there each tick hands what has arrived to it.
+        ' SerialPort never raises DataReceived, so there each tick hands what has arrived on the open
+        ' port to it.
         currTIme += 1
-        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso SerialPort.BytesToRead > 0 Then SerialPort_DataReceived(SerialPort, Nothing)
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso SerialPort.IsOpen AndAlso SerialPort.BytesToRead > 0 Then SerialPort_DataReceived(SerialPort, Nothing)
     End Sub
 
     Private Sub GARNOTIXToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GARNOTIXToolStripMenuItem.Click

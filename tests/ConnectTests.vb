@@ -80,6 +80,29 @@ Public Class ConnectTests
     End Sub
 
     <Fact>
+    Public Sub DisconnectDuringTheReadUnlocksAndConnectsAgain()
+        Using unit As New StandIn("577-1", "TZ50")
+            Ui.Run(Sub()
+                       Dim main = MyProject.Forms.MainForm
+                       ' Clicks DISCONNECT while the read waits for its last reply, channel 1's multiplex.
+                       Dim poll As New System.Windows.Forms.Timer() With {.Interval = 20}
+                       AddHandler poll.Tick, Sub()
+                                                 If main.chGate1.Text = "" Then Exit Sub
+                                                 poll.Dispose()
+                                                 main.ConnectBttn.PerformClick()
+                                             End Sub
+                       poll.Start()
+                       Connect(unit.Port)
+                       Assert.Equal("CONNECT", main.ConnectBttn.Text)
+                       Assert.Equal("0", unit.Send(":SYST:KLOC?"))
+                       Connect(unit.Port)
+                       Assert.Equal({"DISCONNECT", "1"}, {main.ConnectBttn.Text, main.MUXBox1.Text})
+                       Disconnect()
+                   End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ConnectReportsAShortIdentityAndAMissingPort()
         Using unit As New StandIn("X,577-8,1234")
             Ui.Run(Sub()

@@ -41,13 +41,14 @@ Partial Public Class MainForm
         systDCOFFset.Text = GetSetting(":PULSE0:OCO?")
         SystRefClockSet.Enabled = True
         Dim temp As String = GetSetting(":PULSE0:ICL?")
-        ' A numeric reply is shown with a unit ("10" becomes "10 MHz"). Any other reply, including
-        ' an empty one, is shown as "OSC Int".
-        If IsNumeric(temp) Then temp = temp & " MHz" Else temp = "OSC Int"
+        ' A reply that is one of the list's items (the 575's "EXT20" or "20") is shown as it is.
+        ' Otherwise a numeric reply is shown with a unit ("10" becomes "10 MHz"), and any other
+        ' reply, including an empty one, as "OSC Int".
+        If Not SystRefClockSet.Items.Contains(temp) Then temp = If(IsNumeric(temp), temp & " MHz", "OSC Int")
         SystRefClockSet.Text = temp
         SystClockOutSet.Enabled = True
         Dim temp2 As String = GetSetting(":PULSE0:OCL?")
-        If IsNumeric(temp2) Then temp2 = temp2 & " MHz" Else temp2 = "T0"
+        If Not SystClockOutSet.Items.Contains(temp2) Then temp2 = If(IsNumeric(temp2), temp2 & " MHz", "T0")
         SystClockOutSet.Text = temp2
 
         'Get Run Mode

@@ -163,14 +163,17 @@ Partial Public Class MainForm
 
         Dim temp As String
 
+        ' A 575's list holds the unit's own words, so its item is sent as it stands ("20" or "T0").
         ' InStr returns a position, so any entry that contains "MHz" counts as true here.
-        If InStr(SystClockOutSet.Text, "MHz") Then
+        If InStr(devModel, "575") Then
+            temp = SystClockOutSet.Text
+        ElseIf InStr(SystClockOutSet.Text, "MHz") Then
             ' The unit is stripped so only the number is sent, so "10 MHz" becomes ":PULSE0:OCL
             ' 10".
             temp = SystClockOutSet.Text.Replace("MHz", "")
             temp = Trim(temp)
         Else
-            ' Any entry without "MHz" selects T0 as the clock output source.
+            ' On a 577, any entry without "MHz" selects T0 as the clock output source.
             temp = "T0"
         End If
 
@@ -184,11 +187,15 @@ Partial Public Class MainForm
 
         Dim temp As String
 
-        If InStr(SystRefClockSet.Text, "MHz") Then
+        ' A 575's list holds the unit's own words, so its item is sent as it stands ("EXT20" or
+        ' "SYS").
+        If InStr(devModel, "575") Then
+            temp = SystRefClockSet.Text
+        ElseIf InStr(SystRefClockSet.Text, "MHz") Then
             temp = SystRefClockSet.Text.Replace("MHz", "")
             temp = Trim(temp)
         Else
-            ' Any entry without "MHz" selects the system clock as the reference.
+            ' On a 577, any entry without "MHz" selects the system clock as the reference.
             temp = "SYS"
         End If
 

@@ -45,7 +45,7 @@ Public Class ConnectTests
     End Sub
 
     <Fact>
-    Public Sub Connect575UsesItsListsAndFourChannels()
+    Public Sub Connect575UsesItsListsClockWordsAndFourChannels()
         Using unit As New StandIn("575-4", "TZ50")
             unit.Send(":PULSE0:GATE:MODE CHAN", ":PULSE2:CGAT OUTP")
             Ui.Run(Sub()
@@ -57,6 +57,12 @@ Public Class ConnectTests
                            Assert.True(main.CH4.Enabled)
                            Assert.False(main.CH5.Enabled)
                            Assert.Equal({"CHANNEL MENU", "OUTPUT INHIBIT"}, {main.gateMode.Text, main.chGate2.Text})
+                           main.SystRefClockSet.SelectedIndex = main.SystRefClockSet.Items.IndexOf("EXT20")
+                           main.SystClockOutSet.SelectedIndex = main.SystClockOutSet.Items.IndexOf("20")
+                           Assert.Equal({"EXT20", "20"}, {main.GetSetting(":PULSE0:ICL?"), main.GetSetting(":PULSE0:OCL?")})
+                           Disconnect()
+                           Connect(unit.Port)
+                           Assert.Equal({"EXT20", "20"}, {main.SystRefClockSet.Text, main.SystClockOutSet.Text})
                        Finally
                            Disconnect()
                        End Try

@@ -51,7 +51,8 @@ Public Class Unit
         Define("PULS0:BCO", "int", "4")
         Define("PULS0:PCO", "int", "3")
         Define("PULS0:OCO", "int", "2")
-        Define("PULS0:ICL", "SYS num", "SYS")
+        ' The 577 takes a reference clock in MHz; the 575 takes its own words.
+        Define("PULS0:ICL", If(is577, "SYS num", "SYS EXT10 EXT20 EXT25 EXT40 EXT50 EXT80 EXT100"), "SYS")
         Define("PULS0:OCL", "T0 num", "T0")
         Define("PULS0:TRIG:MOD", "DIS TRIG", "DIS")
         Define("PULS0:TRIG:EDG", "RIS FALL", "RIS")

@@ -318,6 +318,8 @@ Partial Public Class MainForm
 
         Dim index As UInt16
         Dim chtype As String
+        ' The unit's minimum period is the largest of its channels' minimums.
+        MinPeriod = 0.00000005
         For index = 1 To ChCount
             AllOutputBoxes.item(index).Items.Clear()
             ' The reply is stripped of CR LF and then of any lone CR so it matches the type names
@@ -329,22 +331,22 @@ Partial Public Class MainForm
                     AllOutputBoxes.item(index).Items.Addrange({"HIZ", "LOZ"})
                     MinCHAmpl(index) = 4
                     MaxCHAmpl(index) = 45
-                    MinPeriod = 0.00001
+                    MinPeriod = Math.Max(MinPeriod, 0.00001)
                 Case "TZ50", "AT20"
                     AllOutputBoxes.item(index).Items.Addrange({"TTL", "ADJ"})
                     MinCHAmpl(index) = 2
                     MaxCHAmpl(index) = 20
-                    MinPeriod = 0.00000005
+                    MinPeriod = Math.Max(MinPeriod, 0.00000005)
                 Case "AT35"
                     AllOutputBoxes.item(index).Items.Addrange({"TTL", "ADJ"})
                     MinCHAmpl(index) = 5
                     MaxCHAmpl(index) = 35
-                    MinPeriod = 0.00024
+                    MinPeriod = Math.Max(MinPeriod, 0.00024)
                 ' Optical types set no amplitude limits, so MinCHAmpl and MaxCHAmpl keep whatever
                 ' values they held before.
                 Case "OPT", "L82", "L130"
                     AllOutputBoxes.item(index).Items.Addrange({"OPT"})
-                    MinPeriod = 0.00000005
+                    MinPeriod = Math.Max(MinPeriod, 0.00000005)
 
 
             End Select

@@ -30,6 +30,7 @@ Public Class ConnectTests
                            Assert.Equal({"TTL", "ADJ"}, main.outputMode2.Items.Cast(Of String))
                            Assert.Equal({"OPT"}, main.outputMode7.Items.Cast(Of String))
                            Assert.Equal({4.0, 45.0, 5.0, 35.0}, {main.MinCHAmpl(1), main.MaxCHAmpl(1), main.MinCHAmpl(4), main.MaxCHAmpl(4)})
+                           Assert.Equal(0.00024, main.MinPeriod)
                            Assert.True(main.RadioBURST.Checked)
                            Assert.Equal({"0.002", "4", "TRIGGERED", "Ch PULSE INHIBIT", "CHC", "0"},
                                         {main.SystRateSet.Text, main.systBurstSet.Text, main.trigMode.Text, main.gateMode.Text, main.PulseCountSrc.Text, main.PulseCountDisp.Text})

@@ -340,9 +340,9 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ConnectBttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConnectBttn.Click
-        ' Convert.ToInt16 throws on non-numeric or out-of-range text before the port is touched.
+        ' Empty, non-numeric or out-of-range text gives no delay (0).
         ' The value is used as milliseconds in DataReceived.
-        deviceDelay = Convert.ToInt16(PortSetting.SystemDelay.Text)
+        Int16.TryParse(PortSetting.SystemDelay.Text, deviceDelay)
         If SerialPort.IsOpen Then
 
             'Attempt to go back to local mode

@@ -22,6 +22,7 @@ Public Class ConnectTests
                       ":PULSE0:COUNTER:COUNT CHC", ":PULSE3:DEL 0.5", ":PULSE8:CMOD DCYCLE", ":PULSE2:STAT 1", ":PULSE4:CGAT LOW")
             Ui.Run(Sub()
                        Try
+                           MyProject.Forms.PortSetting.SystemDelay.Text = ""
                            Dim main = Connect(unit.Port)
                            Assert.Equal("STAND-IN Model: 577-8 Serial Number: 0001", main.Text)
                            Assert.Contains("10 MHz", main.SystRefClockSet.Items.Cast(Of String))
@@ -40,6 +41,7 @@ Public Class ConnectTests
                            Assert.Equal("1.0", main.devDispFW)
                        Finally
                            Disconnect()
+                           MyProject.Forms.PortSetting.SystemDelay.Text = "0"
                        End Try
                    End Sub)
         End Using

@@ -380,13 +380,14 @@ Partial Public Class MainForm
                     devModel = dev(1)
                     devSerial = dev(2)
                     ' If the fourth field or the model has no "-", indexing throws. The Catch
-                    ' below then reports it as an opening error.
+                    ' below then closes the port and reports it as an opening error.
                     Dim FWandFPGA() As String = Split(dev(3), "-")
                     devFW = FWandFPGA(0)
                     devFPGA = FWandFPGA(1)
                     ChCount = Split(devModel, "-")(1)
                 End If
             Catch
+                SerialPort.Close()
                 MsgBox("Error Opening Port " & instList.Text, vbExclamation)
                 Exit Sub
             End Try

@@ -155,6 +155,7 @@ Partial Public Class MainForm
             ' The same Boolean conversion is used here, but inside Try. On a reply that won't
             ' convert, keyLockStat and the image keep their previous values.
             keyLockStat = GetSetting(":SYST:KLOC?")
+            KeyLockBttn.BackgroundImage?.Dispose()
             If keyLockStat Then
                 KeyLockBttn.BackgroundImage = My.Resources.keypadOFF
             Else

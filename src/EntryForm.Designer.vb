@@ -26,7 +26,7 @@ Partial Class EntryForm
         Me.EntryBox = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.clearBttn = New System.Windows.Forms.Button()
-        Me.cencelBttn = New System.Windows.Forms.Button()
+        Me.cancelBttn = New System.Windows.Forms.Button()
         Me.minBttnEntry = New System.Windows.Forms.Button()
         Me.MaxBttnEntry = New System.Windows.Forms.Button()
         Me.defaultBttn = New System.Windows.Forms.Button()
@@ -58,14 +58,14 @@ Partial Class EntryForm
         Me.clearBttn.Text = "CLEAR"
         Me.clearBttn.UseVisualStyleBackColor = True
         '
-        'cencelBttn
+        'cancelBttn
         '
-        Me.cencelBttn.Location = New System.Drawing.Point(31, 77)
-        Me.cencelBttn.Name = "cencelBttn"
-        Me.cencelBttn.Size = New System.Drawing.Size(130, 40)
-        Me.cencelBttn.TabIndex = 4
-        Me.cencelBttn.Text = "CANCEL"
-        Me.cencelBttn.UseVisualStyleBackColor = True
+        Me.cancelBttn.Location = New System.Drawing.Point(31, 77)
+        Me.cancelBttn.Name = "cancelBttn"
+        Me.cancelBttn.Size = New System.Drawing.Size(130, 40)
+        Me.cancelBttn.TabIndex = 4
+        Me.cancelBttn.Text = "CANCEL"
+        Me.cancelBttn.UseVisualStyleBackColor = True
         '
         'minBttnEntry
         '
@@ -102,7 +102,7 @@ Partial Class EntryForm
         Me.Controls.Add(Me.defaultBttn)
         Me.Controls.Add(Me.MaxBttnEntry)
         Me.Controls.Add(Me.minBttnEntry)
-        Me.Controls.Add(Me.cencelBttn)
+        Me.Controls.Add(Me.cancelBttn)
         Me.Controls.Add(Me.clearBttn)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.EntryBox)
@@ -118,7 +118,7 @@ Partial Class EntryForm
     Friend WithEvents EntryBox As TextBox
     Friend WithEvents Button1 As Button
     Friend WithEvents clearBttn As Button
-    Friend WithEvents cencelBttn As Button
+    Friend WithEvents cancelBttn As Button
     Friend WithEvents minBttnEntry As Button
     Friend WithEvents MaxBttnEntry As Button
     Friend WithEvents defaultBttn As Button

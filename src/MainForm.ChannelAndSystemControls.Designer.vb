@@ -48,7 +48,7 @@ Partial Class MainForm
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents SystRefClockSet As System.Windows.Forms.ComboBox
-    Friend WithEvents SystemGoup As System.Windows.Forms.GroupBox
+    Friend WithEvents SystemGroup As System.Windows.Forms.GroupBox
     Friend WithEvents SystModeset As System.Windows.Forms.GroupBox
     Friend WithEvents radioDC As System.Windows.Forms.RadioButton
     Friend WithEvents RadioBURST As System.Windows.Forms.RadioButton

@@ -39,9 +39,9 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SanitzedBttn_MouseEnter(sender As Object, e As EventArgs) Handles SanitzedBttn.MouseEnter
+    Private Sub SanitzedBttn_MouseEnter(sender As Object, e As EventArgs) Handles SanitizeBttn.MouseEnter
 
-        ToolTip1.SetToolTip(SanitzedBttn, "Erases ALL User Settings Save into the Memory Bins")
+        ToolTip1.SetToolTip(SanitizeBttn, "Erases ALL User Settings Save into the Memory Bins")
 
     End Sub
 

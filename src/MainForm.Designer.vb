@@ -56,11 +56,11 @@ Partial Class MainForm
         Me.Label20 = New System.Windows.Forms.Label()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.SystRefClockSet = New System.Windows.Forms.ComboBox()
-        Me.SystemGoup = New System.Windows.Forms.GroupBox()
+        Me.SystemGroup = New System.Windows.Forms.GroupBox()
         Me.SaveRecallSetGroup = New System.Windows.Forms.GroupBox()
         Me.recallMemoryBttn = New System.Windows.Forms.Button()
         Me.saveMemoryBttn = New System.Windows.Forms.Button()
-        Me.SanitzedBttn = New System.Windows.Forms.Button()
+        Me.SanitizeBttn = New System.Windows.Forms.Button()
         Me.FactoryResetBttn = New System.Windows.Forms.Button()
         Me.recallCombo = New System.Windows.Forms.ComboBox()
         Me.saveCombo = New System.Windows.Forms.ComboBox()
@@ -86,7 +86,7 @@ Partial Class MainForm
         Me.dcOFF5 = New System.Windows.Forms.TextBox()
         Me.PulseCounter = New System.Windows.Forms.GroupBox()
         Me.GateGroup = New System.Windows.Forms.GroupBox()
-        Me.retrigMOde = New System.Windows.Forms.Button()
+        Me.retrigMode = New System.Windows.Forms.Button()
         Me.rearmBttn = New System.Windows.Forms.Button()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.gateMode = New System.Windows.Forms.ComboBox()
@@ -205,7 +205,7 @@ Partial Class MainForm
         Me.autoUpdate = New System.Windows.Forms.CheckBox()
         Me.UpdateDisplay = New System.Windows.Forms.Button()
         Me.RatenClock.SuspendLayout()
-        Me.SystemGoup.SuspendLayout()
+        Me.SystemGroup.SuspendLayout()
         Me.SaveRecallSetGroup.SuspendLayout()
         Me.SystModeset.SuspendLayout()
         Me.PulseCounter.SuspendLayout()
@@ -720,24 +720,24 @@ Partial Class MainForm
         Me.SystRefClockSet.Size = New System.Drawing.Size(74, 23)
         Me.SystRefClockSet.TabIndex = 65
         '
-        'SystemGoup
+        'SystemGroup
         '
-        Me.SystemGoup.Controls.Add(Me.SaveRecallSetGroup)
-        Me.SystemGoup.Controls.Add(Me.RatenClock)
-        Me.SystemGoup.Controls.Add(Me.SystModeset)
-        Me.SystemGoup.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SystemGoup.Location = New System.Drawing.Point(15, 100)
-        Me.SystemGoup.Name = "SystemGoup"
-        Me.SystemGoup.Size = New System.Drawing.Size(1020, 135)
-        Me.SystemGoup.TabIndex = 75
-        Me.SystemGoup.TabStop = False
-        Me.SystemGoup.Text = "System"
+        Me.SystemGroup.Controls.Add(Me.SaveRecallSetGroup)
+        Me.SystemGroup.Controls.Add(Me.RatenClock)
+        Me.SystemGroup.Controls.Add(Me.SystModeset)
+        Me.SystemGroup.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SystemGroup.Location = New System.Drawing.Point(15, 100)
+        Me.SystemGroup.Name = "SystemGroup"
+        Me.SystemGroup.Size = New System.Drawing.Size(1020, 135)
+        Me.SystemGroup.TabIndex = 75
+        Me.SystemGroup.TabStop = False
+        Me.SystemGroup.Text = "System"
         '
         'SaveRecallSetGroup
         '
         Me.SaveRecallSetGroup.Controls.Add(Me.recallMemoryBttn)
         Me.SaveRecallSetGroup.Controls.Add(Me.saveMemoryBttn)
-        Me.SaveRecallSetGroup.Controls.Add(Me.SanitzedBttn)
+        Me.SaveRecallSetGroup.Controls.Add(Me.SanitizeBttn)
         Me.SaveRecallSetGroup.Controls.Add(Me.FactoryResetBttn)
         Me.SaveRecallSetGroup.Controls.Add(Me.recallCombo)
         Me.SaveRecallSetGroup.Controls.Add(Me.saveCombo)
@@ -766,14 +766,14 @@ Partial Class MainForm
         Me.saveMemoryBttn.Text = "SAVE"
         Me.saveMemoryBttn.UseVisualStyleBackColor = True
         '
-        'SanitzedBttn
+        'SanitizeBttn
         '
-        Me.SanitzedBttn.Location = New System.Drawing.Point(134, 54)
-        Me.SanitzedBttn.Name = "SanitzedBttn"
-        Me.SanitzedBttn.Size = New System.Drawing.Size(91, 25)
-        Me.SanitzedBttn.TabIndex = 5
-        Me.SanitzedBttn.Text = "Sanitize Device"
-        Me.SanitzedBttn.UseVisualStyleBackColor = True
+        Me.SanitizeBttn.Location = New System.Drawing.Point(134, 54)
+        Me.SanitizeBttn.Name = "SanitizeBttn"
+        Me.SanitizeBttn.Size = New System.Drawing.Size(91, 25)
+        Me.SanitizeBttn.TabIndex = 5
+        Me.SanitizeBttn.Text = "Sanitize Device"
+        Me.SanitizeBttn.UseVisualStyleBackColor = True
         '
         'FactoryResetBttn
         '
@@ -1021,7 +1021,7 @@ Partial Class MainForm
         '
         'GateGroup
         '
-        Me.GateGroup.Controls.Add(Me.retrigMOde)
+        Me.GateGroup.Controls.Add(Me.retrigMode)
         Me.GateGroup.Controls.Add(Me.rearmBttn)
         Me.GateGroup.Controls.Add(Me.Label30)
         Me.GateGroup.Controls.Add(Me.gateLogic)
@@ -1038,15 +1038,15 @@ Partial Class MainForm
         Me.GateGroup.TabStop = False
         Me.GateGroup.Text = "Gate"
         '
-        'retrigMOde
+        'retrigMode
         '
-        Me.retrigMOde.Location = New System.Drawing.Point(376, 23)
-        Me.retrigMOde.Name = "retrigMOde"
-        Me.retrigMOde.Size = New System.Drawing.Size(39, 27)
-        Me.retrigMOde.TabIndex = 69
-        Me.retrigMOde.Text = "ON"
-        Me.retrigMOde.UseVisualStyleBackColor = True
-        Me.retrigMOde.Visible = False
+        Me.retrigMode.Location = New System.Drawing.Point(376, 23)
+        Me.retrigMode.Name = "retrigMode"
+        Me.retrigMode.Size = New System.Drawing.Size(39, 27)
+        Me.retrigMode.TabIndex = 69
+        Me.retrigMode.Text = "ON"
+        Me.retrigMode.UseVisualStyleBackColor = True
+        Me.retrigMode.Visible = False
         '
         'rearmBttn
         '
@@ -2351,7 +2351,7 @@ Partial Class MainForm
         Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.Label31)
         Me.Controls.Add(Me.instList)
-        Me.Controls.Add(Me.SystemGoup)
+        Me.Controls.Add(Me.SystemGroup)
         Me.Controls.Add(Me.Label25)
         Me.Controls.Add(Me.PulseCounter)
         Me.Controls.Add(Me.GateGroup)
@@ -2367,7 +2367,7 @@ Partial Class MainForm
         Me.Name = "MainForm"
         Me.RatenClock.ResumeLayout(False)
         Me.RatenClock.PerformLayout()
-        Me.SystemGoup.ResumeLayout(False)
+        Me.SystemGroup.ResumeLayout(False)
         Me.SaveRecallSetGroup.ResumeLayout(False)
         Me.SystModeset.ResumeLayout(False)
         Me.SystModeset.PerformLayout()

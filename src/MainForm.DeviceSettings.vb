@@ -32,7 +32,7 @@ Partial Public Class MainForm
         'Read System settings                
         SystRateSet.Enabled = True
         SystRateSet.Text = GetSetting(":PULSE0:PER?")
-        SystemGoup.Enabled = True
+        SystemGroup.Enabled = True
         systBurstSet.Enabled = True
         systBurstSet.Text = GetSetting(":PULSE0:BCO?")
         systDCONset.Enabled = True
@@ -188,10 +188,10 @@ Partial Public Class MainForm
         End Select
         TrigEdge.Text = outStr
     End Sub
-    Public Function getCHGateStat(tempGAte As String) As String
+    Public Function getCHGateStat(tempGate As String) As String
         ' The default covers replies outside the five known abbreviations.
         Dim outStr As String = "DISABLED" '[DISabled|PULSeinh|OUTPutinh|LOW|HIGH]           get:PULSE{1-4|0}:CGAT?"):
-        Select Case tempGAte
+        Select Case tempGate
             Case "DIS"
                 outStr = "DISABLED"
             Case "PULS"
@@ -276,7 +276,7 @@ Partial Public Class MainForm
         PulseCounter.Enabled = False
         SystRateSet.Enabled = False
         SystRateSet.Text = ""
-        SystemGoup.Enabled = False
+        SystemGroup.Enabled = False
         systBurstSet.Enabled = False
         systBurstSet.Text = ""
         systDCONset.Enabled = False

@@ -3,7 +3,7 @@ Partial Class MainForm
 
     Friend WithEvents DownloadSettingToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents SaveRecallSetGroup As GroupBox
-    Friend WithEvents SanitzedBttn As Button
+    Friend WithEvents SanitizeBttn As Button
     Friend WithEvents FactoryResetBttn As Button
     Friend WithEvents recallCombo As ComboBox
     Friend WithEvents saveCombo As ComboBox
@@ -29,7 +29,7 @@ Partial Class MainForm
     Friend WithEvents rearmBttn As Button
     Friend WithEvents Label30 As Label
     Friend WithEvents ToolTip1 As ToolTip
-    Friend WithEvents retrigMOde As Button
+    Friend WithEvents retrigMode As Button
     Friend WithEvents Label31 As Label
     Friend WithEvents Label32 As Label
     Friend WithEvents mainformBaud As ComboBox

@@ -88,7 +88,7 @@ Partial Public Class MainForm
         ' Counts ticks; how much time one tick stands for depends on the Timer interval. Mono's
         ' SerialPort never raises DataReceived, so there each tick hands what has arrived on the open
         ' port to it.
-        currTIme += 1
+        currTime += 1
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso SerialPort.IsOpen AndAlso SerialPort.BytesToRead > 0 Then SerialPort_DataReceived(SerialPort, Nothing)
     End Sub
 
@@ -111,7 +111,7 @@ Partial Public Class MainForm
         ReadDevSetting()
     End Sub
 
-    Private Sub SanitzedBttn_Click(sender As Object, e As EventArgs) Handles SanitzedBttn.Click
+    Private Sub SanitzedBttn_Click(sender As Object, e As EventArgs) Handles SanitizeBttn.Click
         Dim Result As String
         Result = MsgBox("About to Clear Memories" + Chr(13) + "Proceed?", MsgBoxStyle.YesNo, "WARNING!!!")
         ' Only a No reply aborts; the dialog offers no other way out.
@@ -152,7 +152,7 @@ Partial Public Class MainForm
     ''' Turns the gate combo text into the short token the command expects. Any text not listed,
     ''' including an empty one, becomes "DIS".
     ''' </summary>
-    Function evaluateChChate(inValue As String) As String
+    Function evaluateChGate(inValue As String) As String
         Select Case inValue
             Case "DISABLED"
                 Return "DIS"
@@ -175,56 +175,56 @@ Partial Public Class MainForm
         If InitLoad = True Then
             Exit Sub
         End If
-        SendData(":PULSE1:CGAT " + evaluateChChate(chGate1.Text))
+        SendData(":PULSE1:CGAT " + evaluateChGate(chGate1.Text))
     End Sub
 
-    Private Sub chGate_SelectedIndexChanged(sender As Object, e As EventArgs) Handles chGate2.SelectedIndexChanged
+    Private Sub chGate2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles chGate2.SelectedIndexChanged
         If InitLoad = True Then
             Exit Sub
         End If
-        SendData(":PULSE2:CGAT " + evaluateChChate(chGate2.Text))
+        SendData(":PULSE2:CGAT " + evaluateChGate(chGate2.Text))
     End Sub
 
     Private Sub chGate3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles chGate3.SelectedIndexChanged
         If InitLoad = True Then
             Exit Sub
         End If
-        SendData(":PULSE3:CGAT " + evaluateChChate(chGate3.Text))
+        SendData(":PULSE3:CGAT " + evaluateChGate(chGate3.Text))
     End Sub
 
     Private Sub chGate4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles chGate4.SelectedIndexChanged
         If InitLoad = True Then
             Exit Sub
         End If
-        SendData(":PULSE4:CGAT " + evaluateChChate(chGate4.Text))
+        SendData(":PULSE4:CGAT " + evaluateChGate(chGate4.Text))
     End Sub
 
     Private Sub chGate5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles chGate5.SelectedIndexChanged
         If InitLoad = True Then
             Exit Sub
         End If
-        SendData(":PULSE5:CGAT " + evaluateChChate(chGate5.Text))
+        SendData(":PULSE5:CGAT " + evaluateChGate(chGate5.Text))
     End Sub
 
     Private Sub chGate6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles chGate6.SelectedIndexChanged
         If InitLoad = True Then
             Exit Sub
         End If
-        SendData(":PULSE6:CGAT " + evaluateChChate(chGate6.Text))
+        SendData(":PULSE6:CGAT " + evaluateChGate(chGate6.Text))
     End Sub
 
     Private Sub chGate7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles chGate7.SelectedIndexChanged
         If InitLoad = True Then
             Exit Sub
         End If
-        SendData(":PULSE7:CGAT " + evaluateChChate(chGate7.Text))
+        SendData(":PULSE7:CGAT " + evaluateChGate(chGate7.Text))
     End Sub
 
     Private Sub chGate8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles chGate8.SelectedIndexChanged
         If InitLoad = True Then
             Exit Sub
         End If
-        SendData(":PULSE8:CGAT " + evaluateChChate(chGate8.Text))
+        SendData(":PULSE8:CGAT " + evaluateChGate(chGate8.Text))
     End Sub
 
 #End Region
@@ -237,7 +237,7 @@ Partial Public Class MainForm
             rearmBttn.Visible = False
         End If
     End Sub
-    Private Sub retrigMOde_Click(sender As Object, e As EventArgs) Handles retrigMOde.Click
+    Private Sub retrigMOde_Click(sender As Object, e As EventArgs) Handles retrigMode.Click
         If retrigModeStat = True Then
             SendData("")
         End If

@@ -213,14 +213,14 @@ Partial Public Class MainForm
         AllCHMUXBoxes.add(MUXBox8)
     End Sub
     ''' <summary>
-    ''' Sends the query and blocks the caller until a reply is flagged or currTIme reaches
-    ''' ProgressBar.Maximum. Returns "timedout" when currTIme has reached 5, otherwise indata.
+    ''' Sends the query and blocks the caller until a reply is flagged or currTime reaches
+    ''' ProgressBar.Maximum. Returns "timedout" when currTime has reached 5, otherwise indata.
     ''' </summary>
     Public Function GetSetting(queryCmd As String) As String
         Dim repstring As String
         SendData(queryCmd)
         Timer.Enabled = True
-        currTIme = 0
+        currTime = 0
         ProgressBar.Value = 0
         ' The bar is shown only while devModel is still empty, so only queries made before a model
         ' is known show progress.
@@ -229,15 +229,15 @@ Partial Public Class MainForm
         End If
         ' This runs on the UI thread, so DoEvents keeps the form and the Timer enabled above
         ' processing events while waiting.
-        Do Until readingDataComplete = True Or currTIme >= ProgressBar.Maximum
+        Do Until readingDataComplete = True Or currTime >= ProgressBar.Maximum
 
             My.Application.DoEvents()
-            ProgressBar.Value = currTIme
+            ProgressBar.Value = currTime
         Loop
 
         Timer.Enabled = False
         ProgressBar.Visible = False
-        If currTIme >= 5 Then
+        If currTime >= 5 Then
             repstring = "timedout"
         Else
             repstring = indata

@@ -35,7 +35,7 @@ Partial Public Class MainForm
     ''' Integer tops out at 2,147,483,647. Incrementing past it throws an OverflowException under
     ''' default checking.
     ''' </summary>
-    Dim currTIme As Integer 'Stores current time from timer
+    Dim currTime As Integer 'Stores current time from timer
     ''' <summary>
     ''' The Byte range of 0 to 255 and its overflow behaviour apply here too.
     ''' </summary>

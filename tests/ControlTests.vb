@@ -181,10 +181,10 @@ Public Class ControlTests
                    AnswerBox("SAVED SETTINGS", "OK")
                    Main.saveMemoryBttn.PerformClick()
                    AnswerBox("WARNING!!!", "No")
-                   Main.SanitzedBttn.PerformClick()
+                   Main.SanitizeBttn.PerformClick()
                    Assert.Equal("0.25", Ask(":PULSE1:DEL?"))
                    AnswerBox("WARNING!!!", "Yes")
-                   Main.SanitzedBttn.PerformClick()
+                   Main.SanitizeBttn.PerformClick()
                    Assert.Equal("0", Main.delaySet1.Text)
                    For Each slot In {"3", "16"}
                        Choose(Main.recallCombo, slot)
@@ -264,7 +264,7 @@ Public Class ControlTests
                    Assert.Equal({"SING", "BURST", "DCYCLE", "NORM"},
                                 {"SINGLE SHOT", "BURST", "DUTY CYCLE", ""}.Select(Function(m) Main.evaluateCMOD(m)))
                    Assert.Equal({"PULS", "OUTP", "LOW", "HIGH", "DIS"},
-                                {"PULSE INHIBIT", "OUTPUT INHIBIT", "ACTIVE LOW", "ACTIVE HIGH", "CHANNEL MENU"}.Select(Function(g) Main.evaluateChChate(g)))
+                                {"PULSE INHIBIT", "OUTPUT INHIBIT", "ACTIVE LOW", "ACTIVE HIGH", "CHANNEL MENU"}.Select(Function(g) Main.evaluateChGate(g)))
                    Assert.Equal({"PULSE INHIBIT", "ACTIVE LOW", "DISABLED"},
                                 {"PULS", "LOW", "CHAN"}.Select(Function(g) Main.getCHGateStat(g)))
                End Sub)

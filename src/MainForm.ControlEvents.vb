@@ -1,31 +1,31 @@
 Partial Public Class MainForm
     Inherits Form
 
-    Function evaluateThisNumber(inputV As String) As String
+    Function evaluateRate(inputV As String) As String
         Dim result As String = ""
-        Dim amplitudeMultiplier As Double = 0
+        Dim rate As Double = 0
 
         ' The text is taken as a period and inverted into a rate, so "0.0001" gives 10000 and is
         ' shown as "10.000k".
-        amplitudeMultiplier = 1 / inputV
+        rate = 1 / inputV
 
         ' The cases are tested top to bottom, so the "k" branch only sees values from 1000 up to
         ' just under 1000000.
-        Select Case amplitudeMultiplier
+        Select Case rate
             Case >= 1000000
-                amplitudeMultiplier = amplitudeMultiplier / 1000000
-                result = Format(amplitudeMultiplier, "0.000") & "M"
-            Case >= 1000 And amplitudeMultiplier < 1000000
-                amplitudeMultiplier = amplitudeMultiplier / 1000
-                result = Format(amplitudeMultiplier, "0.000") & "k"
+                rate = rate / 1000000
+                result = Format(rate, "0.000") & "M"
+            Case >= 1000 And rate < 1000000
+                rate = rate / 1000
+                result = Format(rate, "0.000") & "k"
             ' A rate below 1 is shown with an "m" suffix, so 0.5 becomes "500.000m".
             Case < 1
-                amplitudeMultiplier = amplitudeMultiplier * 1000
-                result = Format(amplitudeMultiplier, "0.000") & "m"
+                rate = rate * 1000
+                result = Format(rate, "0.000") & "m"
             ' Values from 1 to just under 1000 keep three decimals with no suffix, so 250 becomes
             ' "250.000".
             Case Else
-                result = Format(amplitudeMultiplier, "0.000")
+                result = Format(rate, "0.000")
         End Select
 
         Return result
@@ -35,7 +35,7 @@ Partial Public Class MainForm
 
         ' The rate shown here comes from the period in SystRateSet, so it follows that box and not
         ' a separate rate value.
-        ToolTip1.SetToolTip(Label11, "Approx. " & evaluateThisNumber(SystRateSet.Text) & "Hz")
+        ToolTip1.SetToolTip(Label11, "Approx. " & evaluateRate(SystRateSet.Text) & "Hz")
 
     End Sub
 

@@ -40,16 +40,16 @@ Partial Public Class MainForm
         systDCOFFset.Enabled = True
         systDCOFFset.Text = GetSetting(":PULSE0:OCO?")
         SystRefClockSet.Enabled = True
-        Dim temp As String = GetSetting(":PULSE0:ICL?")
+        Dim refClock As String = GetSetting(":PULSE0:ICL?")
         ' A reply that is one of the list's items (the 575's "EXT20" or "20") is shown as it is.
         ' Otherwise a numeric reply is shown with a unit ("10" becomes "10 MHz"), and any other
         ' reply, including an empty one, as "OSC Int".
-        If Not SystRefClockSet.Items.Contains(temp) Then temp = If(IsNumeric(temp), temp & " MHz", "OSC Int")
-        SystRefClockSet.Text = temp
+        If Not SystRefClockSet.Items.Contains(refClock) Then refClock = If(IsNumeric(refClock), refClock & " MHz", "OSC Int")
+        SystRefClockSet.Text = refClock
         SystClockOutSet.Enabled = True
-        Dim temp2 As String = GetSetting(":PULSE0:OCL?")
-        If Not SystClockOutSet.Items.Contains(temp2) Then temp2 = If(IsNumeric(temp2), temp2 & " MHz", "T0")
-        SystClockOutSet.Text = temp2
+        Dim clockOut As String = GetSetting(":PULSE0:OCL?")
+        If Not SystClockOutSet.Items.Contains(clockOut) Then clockOut = If(IsNumeric(clockOut), clockOut & " MHz", "T0")
+        SystClockOutSet.Text = clockOut
 
         'Get Run Mode
         Select Case GetSetting(":PULSE0:MODE?")
@@ -90,8 +90,8 @@ Partial Public Class MainForm
             AllCHGateBoxes(ch).enabled = True
             AllCHMUXBoxes(ch).enabled = True
             'get ch state (ON or 1 means enabled)        
-            Dim ch1 As String = ":PULSE" & CStr(ch) & ""
-            Dim tempSetting As String = GetSetting(ch1 & ":STAT?")
+            Dim chCmd As String = ":PULSE" & CStr(ch) & ""
+            Dim tempSetting As String = GetSetting(chCmd & ":STAT?")
             If tempSetting = "ON" Or tempSetting = "1" Then
                 AllChCheckBoxes(ch).Checked = True
             Else
@@ -105,15 +105,15 @@ Partial Public Class MainForm
             If ChCount > 2 Then AllSyncBoxes(ch).items.AddRange(New String() {"CHC", "CHD"})
             If ChCount > 4 Then AllSyncBoxes(ch).items.AddRange(New String() {"CHE", "CHF", "CHG", "CHH"})
             ' The raw reply is written even if it is not one of the listed items.
-            AllSyncBoxes(ch).text = GetSetting(ch1 & ":SYNC?")
+            AllSyncBoxes(ch).text = GetSetting(chCmd & ":SYNC?")
             'read ch output config      
-            AllOutputBoxes(ch).text = GetSetting(ch1 & ":OUTP:MODE?")
+            AllOutputBoxes(ch).text = GetSetting(chCmd & ":OUTP:MODE?")
             'read ch adjustable amp
-            AllAdJLvlBox(ch).text = GetSetting(ch1 & ":OUTP:AMPL?")
+            AllAdJLvlBox(ch).text = GetSetting(chCmd & ":OUTP:AMPL?")
             'read ch mode
             AllModeBoxes(ch).items.Clear
             AllModeBoxes(ch).items.AddRange(New String() {"NORMAL", "SINGLE SHOT", "BURST", "DUTY CYCLE"})
-            Select Case GetSetting(ch1 & ":CMODE?")
+            Select Case GetSetting(chCmd & ":CMODE?")
                 Case "NORM"
                     AllModeBoxes(ch).text = "NORMAL"
                 Case "DCYC"
@@ -124,16 +124,16 @@ Partial Public Class MainForm
                     AllModeBoxes(ch).text = "BURST"
             End Select
             'Read ch settings
-            AllDelayBoxes(ch).text = GetSetting(ch1 & ":DEL?")
-            AllWidthBoxes(ch).text = GetSetting(ch1 & ":WIDTH?")
-            AllBurstBoxes(ch).text = GetSetting(ch1 & ":BCO?")
-            AllWaitBoxes(ch).text = GetSetting(ch1 & ":WCO?")
-            AllDCONBoxes(ch).text = GetSetting(ch1 & ":PCO?")
-            AllDCOFFBoxes(ch).text = GetSetting(ch1 & ":OCO?")
+            AllDelayBoxes(ch).text = GetSetting(chCmd & ":DEL?")
+            AllWidthBoxes(ch).text = GetSetting(chCmd & ":WIDTH?")
+            AllBurstBoxes(ch).text = GetSetting(chCmd & ":BCO?")
+            AllWaitBoxes(ch).text = GetSetting(chCmd & ":WCO?")
+            AllDCONBoxes(ch).text = GetSetting(chCmd & ":PCO?")
+            AllDCOFFBoxes(ch).text = GetSetting(chCmd & ":OCO?")
             'read ch gates
-            AllCHGateBoxes(ch).text = getCHGateStat(GetSetting(ch1 & ":CGAT?"))
+            AllCHGateBoxes(ch).text = getCHGateStat(GetSetting(chCmd & ":CGAT?"))
             'read ch mux
-            AllCHMUXBoxes(ch).text = GetSetting(ch1 & ":MUX?")
+            AllCHMUXBoxes(ch).text = GetSetting(chCmd & ":MUX?")
         Next ch
         ' This is reached only if every query above returns without an exception.
         InitLoad = False

@@ -260,7 +260,7 @@ Public Class ControlTests
     Public Sub WordAndNumberRules()
         Ui.Run(Sub()
                    Assert.Equal({"2.000M", "10.000k", "250.000", "500.000m"},
-                                {"0.0000005", "0.0001", "0.004", "2"}.Select(Function(p) Main.evaluateThisNumber(p)))
+                                {"0.0000005", "0.0001", "0.004", "2"}.Select(Function(p) Main.evaluateRate(p)))
                    Assert.Equal({"SING", "BURST", "DCYCLE", "NORM"},
                                 {"SINGLE SHOT", "BURST", "DUTY CYCLE", ""}.Select(Function(m) Main.evaluateCMOD(m)))
                    Assert.Equal({"PULS", "OUTP", "LOW", "HIGH", "DIS"},

@@ -701,49 +701,49 @@ Partial Public Class MainForm
     Private Sub delaySet1_Click(sender As Object, e As EventArgs) Handles delaySet1.Click
         ' Delay runs from 0 to MaxDelayWidth with a default of 0, and eleven decimals are kept for
         ' display.
-        delaySet1.Text = Format(setValue(":PULSE1:DEL ", delaySet1.Text, "CH A DELAY", 0, MaxDelayWidth, 0), "0.00000000000")
+        delaySet1.Text = Format(setValue(":PULSE1:DEL ", delaySet1.Text, "CH A DELAY", MinDelay, MaxDelayWidth, 0), "0.00000000000")
 
     End Sub
 
     Private Sub delaySet2_Click(sender As Object, e As EventArgs) Handles delaySet2.Click
 
-        delaySet2.Text = Format(setValue(":PULSE2:DEL ", delaySet2.Text, "CH B DELAY", 0, MaxDelayWidth, 0), "0.00000000000")
+        delaySet2.Text = Format(setValue(":PULSE2:DEL ", delaySet2.Text, "CH B DELAY", MinDelay, MaxDelayWidth, 0), "0.00000000000")
 
     End Sub
 
     Private Sub delaySet3_Click(sender As Object, e As EventArgs) Handles delaySet3.Click
 
-        delaySet3.Text = Format(setValue(":PULSE3:DEL ", delaySet3.Text, "CH C DELAY", 0, MaxDelayWidth, 0), "0.00000000000")
+        delaySet3.Text = Format(setValue(":PULSE3:DEL ", delaySet3.Text, "CH C DELAY", MinDelay, MaxDelayWidth, 0), "0.00000000000")
 
     End Sub
 
     Private Sub delaySet4_Click(sender As Object, e As EventArgs) Handles delaySet4.Click
 
-        delaySet4.Text = Format(setValue(":PULSE4:DEL ", delaySet4.Text, "CH D DELAY", 0, MaxDelayWidth, 0), "0.00000000000")
+        delaySet4.Text = Format(setValue(":PULSE4:DEL ", delaySet4.Text, "CH D DELAY", MinDelay, MaxDelayWidth, 0), "0.00000000000")
 
     End Sub
 
     Private Sub delaySet5_Click(sender As Object, e As EventArgs) Handles delaySet5.Click
 
-        delaySet5.Text = Format(setValue(":PULSE5:DEL ", delaySet5.Text, "CH E DELAY", 0, MaxDelayWidth, 0), "0.00000000000")
+        delaySet5.Text = Format(setValue(":PULSE5:DEL ", delaySet5.Text, "CH E DELAY", MinDelay, MaxDelayWidth, 0), "0.00000000000")
 
     End Sub
 
     Private Sub delaySet6_Click(sender As Object, e As EventArgs) Handles delaySet6.Click
 
-        delaySet6.Text = Format(setValue(":PULSE6:DEL ", delaySet6.Text, "CH F DELAY", 0, MaxDelayWidth, 0), "0.00000000000")
+        delaySet6.Text = Format(setValue(":PULSE6:DEL ", delaySet6.Text, "CH F DELAY", MinDelay, MaxDelayWidth, 0), "0.00000000000")
 
     End Sub
 
     Private Sub delaySet7_Click(sender As Object, e As EventArgs) Handles delaySet7.Click
 
-        delaySet7.Text = Format(setValue(":PULSE7:DEL ", delaySet7.Text, "CH G DELAY", 0, MaxDelayWidth, 0), "0.00000000000")
+        delaySet7.Text = Format(setValue(":PULSE7:DEL ", delaySet7.Text, "CH G DELAY", MinDelay, MaxDelayWidth, 0), "0.00000000000")
 
     End Sub
 
     Private Sub delaySet8_Click(sender As Object, e As EventArgs) Handles delaySet8.Click
 
-        delaySet8.Text = Format(setValue(":PULSE8:DEL ", delaySet8.Text, "CH H DELAY", 0, MaxDelayWidth, 0), "0.00000000000")
+        delaySet8.Text = Format(setValue(":PULSE8:DEL ", delaySet8.Text, "CH H DELAY", MinDelay, MaxDelayWidth, 0), "0.00000000000")
 
     End Sub
 

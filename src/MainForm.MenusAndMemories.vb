@@ -113,7 +113,7 @@ Partial Public Class MainForm
 
     Private Sub SanitzedBttn_Click(sender As Object, e As EventArgs) Handles SanitizeBttn.Click
         Dim Result As String
-        Result = MsgBox("About to Clear Memories" + Chr(13) + "Proceed?", MsgBoxStyle.YesNo, "WARNING!!!")
+        Result = MsgBox("About to Clear Memories" + vbCr + "Proceed?", MsgBoxStyle.YesNo, "WARNING!!!")
         ' Only a No reply aborts; the dialog offers no other way out.
         If Result = vbNo Then
             Exit Sub
@@ -286,7 +286,7 @@ Partial Public Class MainForm
         ' number.
         SendData("*SAV " + saveCombo.Text)
         ' The message appears whatever the device did with the command.
-        MsgBox("Current Setting is Saved" + Chr(13) + "Memory #" + saveCombo.Text, MsgBoxStyle.Information, "SAVED SETTINGS")
+        MsgBox("Current Setting is Saved" + vbCr + "Memory #" + saveCombo.Text, MsgBoxStyle.Information, "SAVED SETTINGS")
     End Sub
     Private Sub recallMemoryBttn_Click(sender As Object, e As EventArgs) Handles recallMemoryBttn.Click
         SendData("*RCL " + recallCombo.Text)

@@ -256,7 +256,7 @@ Partial Public Class MainForm
             Acknowledge = False
             ' Every command ends in CR LF. Replies are stripped of the same endings in
             ' setChannelTypes.
-            cmdString = cmdString & Chr(13) & Chr(10)
+            cmdString = cmdString & vbCrLf
             SerialPort.Write(cmdString)
         End If
 
@@ -324,8 +324,8 @@ Partial Public Class MainForm
             AllOutputBoxes.item(index).Items.Clear()
             ' The reply is stripped of CR LF and then of any lone CR so it matches the type names
             ' exactly.
-            chtype = GetSetting(":PULSE" & index & ":CAL:TYPE?").Replace(Chr(13) & Chr(10), "")
-            chtype = chtype.Replace(Chr(13), "")
+            chtype = GetSetting(":PULSE" & index & ":CAL:TYPE?").Replace(vbCrLf, "")
+            chtype = chtype.Replace(vbCr, "")
             Select Case chtype
                 Case "AT45"
                     AllOutputBoxes.item(index).Items.Addrange({"HIZ", "LOZ"})

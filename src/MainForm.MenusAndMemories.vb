@@ -11,74 +11,74 @@ Partial Public Class MainForm
     Private Sub burstCount7_Click(sender As Object, e As EventArgs) Handles burstCount7.Click
         ' Channels A to H map to PULSE1 to PULSE8. Format with "0" writes the result back as a
         ' whole number, so 12 shows as "12" with no decimals.
-        burstCount7.Text = Format((setValue(":PULSE7:BCO ", burstCount7.Text, "CH G BURST COUNT", 1, MaxCounters, 5)), "0")
+        burstCount7.Text = Format(setValue(":PULSE7:BCO ", burstCount7.Text, "CH G BURST COUNT", 1, MaxCounters, 5), "0")
     End Sub
 
     Private Sub burstCount8_Click(sender As Object, e As EventArgs) Handles burstCount8.Click
-        burstCount8.Text = Format((setValue(":PULSE8:BCO ", burstCount8.Text, "CH H BURST COUNT", 1, MaxCounters, 5)), "0")
+        burstCount8.Text = Format(setValue(":PULSE8:BCO ", burstCount8.Text, "CH H BURST COUNT", 1, MaxCounters, 5), "0")
     End Sub
     Private Sub dcON1_Click(sender As Object, e As EventArgs) Handles dcON1.Click
-        dcON1.Text = Format((setValue(":PULSE1:PCO ", dcON1.Text, "CH A PULSE ON COUNT", 1, MaxCounters, 4)), "0")
+        dcON1.Text = Format(setValue(":PULSE1:PCO ", dcON1.Text, "CH A PULSE ON COUNT", 1, MaxCounters, 4), "0")
     End Sub
 
     Private Sub dcON2_Click(sender As Object, e As EventArgs) Handles dcON2.Click
-        dcON2.Text = Format((setValue(":PULSE2:PCO ", dcON2.Text, "CH B PULSE ON COUNT", 1, MaxCounters, 4)), "0")
+        dcON2.Text = Format(setValue(":PULSE2:PCO ", dcON2.Text, "CH B PULSE ON COUNT", 1, MaxCounters, 4), "0")
     End Sub
 
     Private Sub dcON3_Click(sender As Object, e As EventArgs) Handles dcON3.Click
-        dcON3.Text = Format((setValue(":PULSE3:PCO ", dcON3.Text, "CH C PULSE ON COUNT", 1, MaxCounters, 4)), "0")
+        dcON3.Text = Format(setValue(":PULSE3:PCO ", dcON3.Text, "CH C PULSE ON COUNT", 1, MaxCounters, 4), "0")
     End Sub
 
     Private Sub dcON4_Click(sender As Object, e As EventArgs) Handles dcON4.Click
-        dcON4.Text = Format((setValue(":PULSE4:PCO ", dcON4.Text, "CH D PULSE ON COUNT", 1, MaxCounters, 4)), "0")
+        dcON4.Text = Format(setValue(":PULSE4:PCO ", dcON4.Text, "CH D PULSE ON COUNT", 1, MaxCounters, 4), "0")
     End Sub
 
     Private Sub dcON5_Click(sender As Object, e As EventArgs) Handles dcON5.Click
-        dcON5.Text = Format((setValue(":PULSE5:PCO ", dcON5.Text, "CH E PULSE ON COUNT", 1, MaxCounters, 4)), "0")
+        dcON5.Text = Format(setValue(":PULSE5:PCO ", dcON5.Text, "CH E PULSE ON COUNT", 1, MaxCounters, 4), "0")
     End Sub
 
     Private Sub dcON6_Click(sender As Object, e As EventArgs) Handles dcON6.Click
-        dcON6.Text = Format((setValue(":PULSE6:PCO ", dcON6.Text, "CH F PULSE ON COUNT", 1, MaxCounters, 4)), "0")
+        dcON6.Text = Format(setValue(":PULSE6:PCO ", dcON6.Text, "CH F PULSE ON COUNT", 1, MaxCounters, 4), "0")
     End Sub
 
     Private Sub dcON7_Click(sender As Object, e As EventArgs) Handles dcON7.Click
-        dcON7.Text = Format((setValue(":PULSE7:PCO ", dcON7.Text, "CH G PULSE ON COUNT", 1, MaxCounters, 4)), "0")
+        dcON7.Text = Format(setValue(":PULSE7:PCO ", dcON7.Text, "CH G PULSE ON COUNT", 1, MaxCounters, 4), "0")
     End Sub
 
     Private Sub dcON8_Click(sender As Object, e As EventArgs) Handles dcON8.Click
-        dcON8.Text = Format((setValue(":PULSE8:PCO ", dcON8.Text, "CH H PULSE ON COUNT", 1, MaxCounters, 4)), "0")
+        dcON8.Text = Format(setValue(":PULSE8:PCO ", dcON8.Text, "CH H PULSE ON COUNT", 1, MaxCounters, 4), "0")
     End Sub
     Private Sub dcOFF1_Click(sender As Object, e As EventArgs) Handles dcOFF1.Click
         ' OCO sets the off count; the limits match the on and burst counts, 1 to MaxCounters.
-        dcOFF1.Text = Format((setValue(":PULSE1:OCO ", dcOFF1.Text, "CH A PULSE OFF COUNT", 1, MaxCounters, 3)), "0")
+        dcOFF1.Text = Format(setValue(":PULSE1:OCO ", dcOFF1.Text, "CH A PULSE OFF COUNT", 1, MaxCounters, 3), "0")
     End Sub
 
     Private Sub dcOFF2_Click(sender As Object, e As EventArgs) Handles dcOFF2.Click
-        dcOFF2.Text = Format((setValue(":PULSE2:OCO ", dcOFF2.Text, "CH B PULSE OFF COUNT", 1, MaxCounters, 3)), "0")
+        dcOFF2.Text = Format(setValue(":PULSE2:OCO ", dcOFF2.Text, "CH B PULSE OFF COUNT", 1, MaxCounters, 3), "0")
     End Sub
 
     Private Sub dcOFF3_Click(sender As Object, e As EventArgs) Handles dcOFF3.Click
-        dcOFF3.Text = Format((setValue(":PULSE3:OCO ", dcOFF3.Text, "CH C PULSE OFF COUNT", 1, MaxCounters, 3)), "0")
+        dcOFF3.Text = Format(setValue(":PULSE3:OCO ", dcOFF3.Text, "CH C PULSE OFF COUNT", 1, MaxCounters, 3), "0")
     End Sub
 
     Private Sub dcOFF4_Click(sender As Object, e As EventArgs) Handles dcOFF4.Click
-        dcOFF4.Text = Format((setValue(":PULSE4:OCO ", dcOFF4.Text, "CH D PULSE OFF COUNT", 1, MaxCounters, 3)), "0")
+        dcOFF4.Text = Format(setValue(":PULSE4:OCO ", dcOFF4.Text, "CH D PULSE OFF COUNT", 1, MaxCounters, 3), "0")
     End Sub
 
     Private Sub dcOFF5_Click(sender As Object, e As EventArgs) Handles dcOFF5.Click
-        dcOFF5.Text = Format((setValue(":PULSE5:OCO ", dcOFF5.Text, "CH E PULSE OFF COUNT", 1, MaxCounters, 3)), "0")
+        dcOFF5.Text = Format(setValue(":PULSE5:OCO ", dcOFF5.Text, "CH E PULSE OFF COUNT", 1, MaxCounters, 3), "0")
     End Sub
 
     Private Sub dcOFF6_Click(sender As Object, e As EventArgs) Handles dcOFF6.Click
-        dcOFF6.Text = Format((setValue(":PULSE6:OCO ", dcOFF6.Text, "CH F PULSE OFF COUNT", 1, MaxCounters, 3)), "0")
+        dcOFF6.Text = Format(setValue(":PULSE6:OCO ", dcOFF6.Text, "CH F PULSE OFF COUNT", 1, MaxCounters, 3), "0")
     End Sub
 
     Private Sub dcOFF7_Click(sender As Object, e As EventArgs) Handles dcOFF7.Click
-        dcOFF7.Text = Format((setValue(":PULSE7:OCO ", dcOFF7.Text, "CH G PULSE OFF COUNT", 1, MaxCounters, 3)), "0")
+        dcOFF7.Text = Format(setValue(":PULSE7:OCO ", dcOFF7.Text, "CH G PULSE OFF COUNT", 1, MaxCounters, 3), "0")
     End Sub
 
     Private Sub dcOFF8_Click(sender As Object, e As EventArgs) Handles dcOFF8.Click
-        dcOFF8.Text = Format((setValue(":PULSE8:OCO ", dcOFF8.Text, "CH H PULSE OFF COUNT", 1, MaxCounters, 3)), "0")
+        dcOFF8.Text = Format(setValue(":PULSE8:OCO ", dcOFF8.Text, "CH H PULSE OFF COUNT", 1, MaxCounters, 3), "0")
     End Sub
 
 #End Region
@@ -248,28 +248,28 @@ Partial Public Class MainForm
     Private Sub MUXBox1_Click(sender As Object, e As EventArgs) Handles MUXBox1.Click
         ' The range is 1 to 255 for every channel, and the last argument doubles per channel: 1
         ' for CH A, 2 for CH B, up to 128 for CH H.
-        MUXBox1.Text = Format((setValue(":PULSE1:MUX ", MUXBox1.Text, "MULTIPLEX VALUE for CH A", 1, 255, 1)), "0")
+        MUXBox1.Text = Format(setValue(":PULSE1:MUX ", MUXBox1.Text, "MULTIPLEX VALUE for CH A", 1, 255, 1), "0")
     End Sub
     Private Sub MUXBox2_Click(sender As Object, e As EventArgs) Handles MUXBox2.Click
-        MUXBox2.Text = Format((setValue(":PULSE2:MUX ", MUXBox2.Text, "MULTIPLEX VALUE for CH B", 1, 255, 2)), "0")
+        MUXBox2.Text = Format(setValue(":PULSE2:MUX ", MUXBox2.Text, "MULTIPLEX VALUE for CH B", 1, 255, 2), "0")
     End Sub
     Private Sub MUXBox3_Click(sender As Object, e As EventArgs) Handles MUXBox3.Click
-        MUXBox3.Text = Format((setValue(":PULSE3:MUX ", MUXBox3.Text, "MULTIPLEX VALUE for CH C", 1, 255, 4)), "0")
+        MUXBox3.Text = Format(setValue(":PULSE3:MUX ", MUXBox3.Text, "MULTIPLEX VALUE for CH C", 1, 255, 4), "0")
     End Sub
     Private Sub MUXBox4_Click(sender As Object, e As EventArgs) Handles MUXBox4.Click
-        MUXBox4.Text = Format((setValue(":PULSE4:MUX ", MUXBox4.Text, "MULTIPLEX VALUE for CH D", 1, 255, 8)), "0")
+        MUXBox4.Text = Format(setValue(":PULSE4:MUX ", MUXBox4.Text, "MULTIPLEX VALUE for CH D", 1, 255, 8), "0")
     End Sub
     Private Sub MUXBox5_Click(sender As Object, e As EventArgs) Handles MUXBox5.Click
-        MUXBox5.Text = Format((setValue(":PULSE5:MUX ", MUXBox5.Text, "MULTIPLEX VALUE for CH E", 1, 255, 16)), "0")
+        MUXBox5.Text = Format(setValue(":PULSE5:MUX ", MUXBox5.Text, "MULTIPLEX VALUE for CH E", 1, 255, 16), "0")
     End Sub
     Private Sub MUXBox6_Click(sender As Object, e As EventArgs) Handles MUXBox6.Click
-        MUXBox6.Text = Format((setValue(":PULSE6:MUX ", MUXBox6.Text, "MULTIPLEX VALUE for CH F", 1, 255, 32)), "0")
+        MUXBox6.Text = Format(setValue(":PULSE6:MUX ", MUXBox6.Text, "MULTIPLEX VALUE for CH F", 1, 255, 32), "0")
     End Sub
     Private Sub MUXBox7_Click(sender As Object, e As EventArgs) Handles MUXBox7.Click
-        MUXBox7.Text = Format((setValue(":PULSE7:MUX ", MUXBox7.Text, "MULTIPLEX VALUE for CH G", 1, 255, 64)), "0")
+        MUXBox7.Text = Format(setValue(":PULSE7:MUX ", MUXBox7.Text, "MULTIPLEX VALUE for CH G", 1, 255, 64), "0")
     End Sub
     Private Sub MUXBox8_Click(sender As Object, e As EventArgs) Handles MUXBox8.Click
-        MUXBox8.Text = Format((setValue(":PULSE8:MUX ", MUXBox8.Text, "MULTIPLEX VALUE for CH H", 1, 255, 128)), "0")
+        MUXBox8.Text = Format(setValue(":PULSE8:MUX ", MUXBox8.Text, "MULTIPLEX VALUE for CH H", 1, 255, 128), "0")
     End Sub
 #End Region
 #Region "BAUD RATES"

@@ -3,11 +3,9 @@ Partial Public Class MainForm
 
     Function evaluateRate(inputV As String) As String
         Dim result As String = ""
-        Dim rate As Double = 0
-
         ' The text is taken as a period and inverted into a rate, so "0.0001" gives 10000 and is
         ' shown as "10.000k".
-        rate = 1 / inputV
+        Dim rate As Double = 1 / inputV
 
         ' The cases are tested top to bottom, so the "k" branch only sees values from 1000 up to
         ' just under 1000000.
@@ -75,14 +73,10 @@ Partial Public Class MainForm
 
 
     Private Sub KeyLockBttn_Click(sender As Object, e As EventArgs) Handles KeyLockBttn.Click
-        ' This holds the MsgBox result, which is compared with vbYes below.
-        Dim varConfirm As String = "0"
-
         If keyLockStat Then
             ' Only unlocking asks for confirmation; locking is sent straight away.
-            varConfirm = MsgBox("Unlocking Keypad can cause settings not sync with the unit." & vbCrLf & "Do you want to Proceed ?", vbYesNo, "KEYPAD UNLOCK WARNING")
             ' Choosing No sends nothing, so the keypad stays locked.
-            If varConfirm = vbYes Then SendData(":SYST:KLOC 0")
+            If MsgBox("Unlocking Keypad can cause settings not sync with the unit." & vbCrLf & "Do you want to Proceed ?", vbYesNo, "KEYPAD UNLOCK WARNING") = vbYes Then SendData(":SYST:KLOC 0")
         Else
             SendData(":SYST:KLOC 1")
         End If
@@ -628,8 +622,6 @@ Partial Public Class MainForm
         ' During InitLoad no dialog opens and nothing is sent, so the box keeps its current value.
         If InitLoad Then Return currentValue
 
-        Dim tempVal As String = currentValue
-
         ' The limits and default are set on EntryForm before ShowDialog, so the dialog has them
         ' while the value is being entered.
         EntryForm.EntryBox.Text = currentValue
@@ -638,7 +630,7 @@ Partial Public Class MainForm
         EntryForm.MaxValue = MaxV
         EntryForm.DefaultVal = defaultVal
         EntryForm.ShowDialog()
-        tempVal = EntryForm.EntryBox.Text
+        Dim tempVal As String = EntryForm.EntryBox.Text
 
         ' Every cmd passed in ends in a space, so ":PULSE0:PER " with "0.0001" becomes
         ' ":PULSE0:PER 0.0001".

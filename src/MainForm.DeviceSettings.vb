@@ -90,7 +90,7 @@ Partial Public Class MainForm
             AllCHGateBoxes(ch).enabled = True
             AllCHMUXBoxes(ch).enabled = True
             'get ch state (ON or 1 means enabled)        
-            Dim chCmd As String = ":PULSE" & CStr(ch) & ""
+            Dim chCmd As String = ":PULSE" & ch
             Dim tempSetting As String = GetSetting(chCmd & ":STAT?")
             If tempSetting = "ON" Or tempSetting = "1" Then
                 AllChCheckBoxes(ch).Checked = True
@@ -407,8 +407,7 @@ Partial Public Class MainForm
     Private Sub SerialPort_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort.DataReceived
         ' DataReceived runs on a thread-pool thread, not the UI thread. A reply can arrive in
         ' pieces, so text accumulates in Buffer until a CR is present.
-        Dim tempBuffer As String = SerialPort.ReadExisting()
-        Buffer = Buffer & tempBuffer
+        Buffer = Buffer & SerialPort.ReadExisting()
         If InStr(Buffer, vbCr) Then
             DUTRcvdData = Buffer
 

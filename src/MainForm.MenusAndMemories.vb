@@ -112,10 +112,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub SanitzedBttn_Click(sender As Object, e As EventArgs) Handles SanitizeBttn.Click
-        Dim Result As String
-        Result = MsgBox("About to Clear Memories" + vbCr + "Proceed?", MsgBoxStyle.YesNo, "WARNING!!!")
-        ' Only a No reply aborts; the dialog offers no other way out.
-        If Result = vbNo Then
+        If MsgBox("About to Clear Memories" + vbCr + "Proceed?", MsgBoxStyle.YesNo, "WARNING!!!") = vbNo Then
+            ' Only a No reply aborts; the dialog offers no other way out.
             Exit Sub
         End If
         SendData("*RCL 0")

@@ -5,18 +5,18 @@ Public Class PortSetting
 
         ' Parity Combo Box
 
-        Dim parity As String = "0" + " - None"
+        Dim parity As String = "0 - None"
         Select Case MainForm.serialParity
             Case 0
-                parity = "0" + " - None"
+                parity = "0 - None"
             Case 1
-                parity = "1" + " - Odd"
+                parity = "1 - Odd"
             Case 2
-                parity = "2" + " - Even"
+                parity = "2 - Even"
             Case 3
-                parity = "3" + " - Mark"
+                parity = "3 - Mark"
             Case 4
-                parity = "4" + " - Space"
+                parity = "4 - Space"
         End Select
 
         ' Set GUI elements to existing values

@@ -76,7 +76,7 @@ Partial Public Class MainForm
 
         'get individual channel settings
         For ch As Integer = 1 To ChCount
-            AllAdJLvlBox(ch).Enabled = True
+            AllAdjLvlBox(ch).Enabled = True
             AllChCheckBoxes(ch).Enabled = True
             AllSyncBoxes(ch).Enabled = True
             AllModeBoxes(ch).Enabled = True
@@ -109,7 +109,7 @@ Partial Public Class MainForm
             'read ch output config      
             AllOutputBoxes(ch).text = GetSetting(chCmd & ":OUTP:MODE?")
             'read ch adjustable amp
-            AllAdJLvlBox(ch).text = GetSetting(chCmd & ":OUTP:AMPL?")
+            AllAdjLvlBox(ch).text = GetSetting(chCmd & ":OUTP:AMPL?")
             'read ch mode
             AllModeBoxes(ch).items.Clear
             AllModeBoxes(ch).items.AddRange(New String() {"NORMAL", "SINGLE SHOT", "BURST", "DUTY CYCLE"})
@@ -296,16 +296,16 @@ Partial Public Class MainForm
         ' The loop uses the current ChCount, so it must run before a new connection changes
         ' ChCount.
         For ch As Integer = 1 To ChCount
-            AllAdJLvlBox(ch).Enabled = False
-            AllAdJLvlBox(ch).text = ""
+            AllAdjLvlBox(ch).Enabled = False
+            AllAdjLvlBox(ch).text = ""
             AllChCheckBoxes(ch).Enabled = False
             AllChCheckBoxes(ch).Checked = False
             AllSyncBoxes(ch).Enabled = False
             AllSyncBoxes(ch).Text = ""
             AllModeBoxes(ch).Enabled = False
             AllModeBoxes(ch).Text = ""
-            AllAdJLvlBox(ch).Enabled = False
-            AllAdJLvlBox(ch).Text = ""
+            AllAdjLvlBox(ch).Enabled = False
+            AllAdjLvlBox(ch).Text = ""
             AllOutputBoxes(ch).Enabled = False
             AllOutputBoxes(ch).Text = ""
             AllDelayBoxes(ch).Enabled = False

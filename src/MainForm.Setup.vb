@@ -11,7 +11,7 @@ Partial Public Class MainForm
     Public AllBurstBoxes As New Microsoft.VisualBasic.Collection
     Public AllDCONBoxes As New Microsoft.VisualBasic.Collection
     Public AllDCOFFBoxes As New Microsoft.VisualBasic.Collection
-    Public AllAdJLvlBox As New Microsoft.VisualBasic.Collection
+    Public AllAdjLvlBox As New Microsoft.VisualBasic.Collection
     Public AllCHGateBoxes As New Microsoft.VisualBasic.Collection
     Public AllCHMUXBoxes As New Microsoft.VisualBasic.Collection
     Public readingDataComplete As Boolean = False
@@ -131,14 +131,14 @@ Partial Public Class MainForm
         AllOutputBoxes.add(outputMode6)
         AllOutputBoxes.add(outputMode7)
         AllOutputBoxes.add(outputMode8)
-        AllAdJLvlBox.add(adjLevel1)
-        AllAdJLvlBox.add(adjLevel2)
-        AllAdJLvlBox.add(adjLevel3)
-        AllAdJLvlBox.add(adjLevel4)
-        AllAdJLvlBox.add(adjLevel5)
-        AllAdJLvlBox.add(adjLevel6)
-        AllAdJLvlBox.add(adjLevel7)
-        AllAdJLvlBox.add(adjLevel8)
+        AllAdjLvlBox.add(adjLevel1)
+        AllAdjLvlBox.add(adjLevel2)
+        AllAdjLvlBox.add(adjLevel3)
+        AllAdjLvlBox.add(adjLevel4)
+        AllAdjLvlBox.add(adjLevel5)
+        AllAdjLvlBox.add(adjLevel6)
+        AllAdjLvlBox.add(adjLevel7)
+        AllAdjLvlBox.add(adjLevel8)
         AllSyncBoxes.add(syncTo1)
         AllSyncBoxes.add(syncTo2)
         AllSyncBoxes.add(syncTo3)

@@ -35,7 +35,7 @@ Public Class EntryForm
         EntryBox.Text = ""
     End Sub
 
-    Private Sub cencelBttn_Click(sender As Object, e As EventArgs) Handles cancelBttn.Click
+    Private Sub cancelBttn_Click(sender As Object, e As EventArgs) Handles cancelBttn.Click
         EntryBox.Text = OldEntry
         Me.Close()
     End Sub

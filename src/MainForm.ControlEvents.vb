@@ -37,7 +37,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SanitzedBttn_MouseEnter(sender As Object, e As EventArgs) Handles SanitizeBttn.MouseEnter
+    Private Sub SanitizeBttn_MouseEnter(sender As Object, e As EventArgs) Handles SanitizeBttn.MouseEnter
 
         ToolTip1.SetToolTip(SanitizeBttn, "Erases ALL User Settings Save into the Memory Bins")
 

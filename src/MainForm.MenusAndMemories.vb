@@ -111,7 +111,7 @@ Partial Public Class MainForm
         ReadDevSetting()
     End Sub
 
-    Private Sub SanitzedBttn_Click(sender As Object, e As EventArgs) Handles SanitizeBttn.Click
+    Private Sub SanitizeBttn_Click(sender As Object, e As EventArgs) Handles SanitizeBttn.Click
         If MsgBox("About to Clear Memories" + vbCr + "Proceed?", MsgBoxStyle.YesNo, "WARNING!!!") = vbNo Then
             ' Only a No reply aborts; the dialog offers no other way out.
             Exit Sub
@@ -235,7 +235,7 @@ Partial Public Class MainForm
             rearmBttn.Visible = False
         End If
     End Sub
-    Private Sub retrigMOde_Click(sender As Object, e As EventArgs) Handles retrigMode.Click
+    Private Sub retrigMode_Click(sender As Object, e As EventArgs) Handles retrigMode.Click
         If retrigModeStat = True Then
             SendData("")
         End If
